@@ -29,6 +29,12 @@ Public Class Form1
         Public 縮小率 As Double
         Public 内接size As Size
         Public 内接point As Point
+        Public Sub New(ByVal 枠 As Size, ByVal 画像 As Size)
+            If 画像.Width = 0 Or 画像.Height = 0 Then Exit Sub
+            縮小率 = Math.Min(枠.Width / 画像.Width, 枠.Height / 画像.Height)
+            内接size = New Size(CInt(画像.Width * 縮小率), CInt(画像.Height * 縮小率))
+            内接point = New Point((枠.Width - 内接size.Width) \ 2, (枠.Height - 内接size.Height) \ 2)
+        End Sub
     End Class
 
     Private 背景画像path As String
@@ -217,7 +223,7 @@ Public Class Form1
         ' The output copies the relative subfolder under the output folder and replaces the
         ' extension. 画像種別 includes the dot, so "D:\out" + "a\b.png" + ".jpg" gives
         ' "D:\out\a\b.jpg".
-        Dim 保存path As String = 生成path & "\" & 処理対象省略Path
+        Dim 保存path As String = 生成path & Path.DirectorySeparatorChar & 処理対象省略Path
         保存path = Path.Combine(Path.GetDirectoryName(保存path), Path.GetFileNameWithoutExtension(保存path) & 画像種別)
         ' Val turns a non-numeric quality string into 0.
         Dim jpg品質 As Integer = Val(My.Settings.jpg画像品質)
@@ -280,7 +286,7 @@ Public Class Form1
         Dim i As Integer = ListBox対象ファイル.SelectedIndex
         If i >= 0 Then
             処理対象省略Path = 処理対象sps(i)
-            処理対象path = 処理対象フォルダ & "\" & 処理対象省略Path
+            処理対象path = 処理対象フォルダ & Path.DirectorySeparatorChar & 処理対象省略Path
             If File.Exists(処理対象path) Then
                 処理対象Image = Image.FromFile(処理対象path)
                 画像表示()
@@ -312,6 +318,7 @@ Public Class Form1
         Dim f1 As New Form画像ファイル作成
         With f1
             Formをマウス位置に配置(.Button生成)
+            My.Settings.処理対象フォルダ = 処理対象フォルダ
             .ShowDialog()
             Select Case .命令
                 ' Any other value, such as after cancelling, does nothing.
@@ -399,23 +406,6 @@ Public Class Form1
         DragDropSub(sender, e)
     End Sub
 
-    Public Sub DragEnterSub(sender As Object, e As DragEventArgs)
-        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            Dim dropPath As String = DragDropGetPath(e)
-            If dropPath = "" Then
-                e.Effect = DragDropEffects.None
-            Else
-                Dim ext As String = Path.GetExtension(dropPath)
-                If is画像拡張子(ext) Then
-                    e.Effect = DragDropEffects.Link
-                ElseIf (Directory.Exists(dropPath)) Then
-                    e.Effect = DragDropEffects.Link
-                Else
-                    e.Effect = DragDropEffects.None
-                End If
-            End If
-        End If
-    End Sub
     Private Sub DragDropSub(sender As Object, e As DragEventArgs)
 
         Dim Effect As DragDropEffects
