@@ -140,6 +140,7 @@ Public Class 仕事Tests
         窓.Button窓色変更.PerformClick()
         待つ(400)
         Assert.Equal(Color.FromArgb(0, 255, 0), 額縁合成.My.MySettings.Default.窓色)
+        Assert.Equal(Color.FromArgb(0, 255, 0), 窓.Panel1.BackColor)
         画素(Color.Lime, 180, 100)
     End Sub
 
@@ -159,10 +160,11 @@ Public Class 仕事Tests
     <Fact>
     Sub 設定呼出は値を当てて一覧と背景を読み直す()
         Dim 設定file As String = Path.Combine(素.根, "呼出.txt")
-        設定file作成(設定file, 素)
+        設定file作成(設定file, 素, True)
         ファイル応答(主.OpenFileDialog1, 設定file)
         設定指令(Function(d) d.Button設定呼出)
-        Assert.Equal({"a.png", "b.jpg"}, 一覧())
+        Assert.True(主.CheckBoxサブフォルダも.Checked)
+        Assert.Equal({"a.png", "b.jpg", Path.Combine("sub", "c.png")}, 一覧())
         Assert.Equal(Path.Combine(Path.GetFileName(素.根), "呼出.txt"), 額縁合成.My.MySettings.Default.設定file)
         表示("a.png")
         画素(Color.Black, 10, 10)

@@ -45,8 +45,8 @@ Module 操作
     End Sub
 
     ''' <summary>A settings file as 設定save writes it: the photo folder, the frame 300x200, the window 200x100 at (50,50).</summary>
-    Sub 設定file作成(ByVal p As String, ByVal 素 As 素材)
-        File.WriteAllText(p, String.Join(vbCrLf, {素.写真, "False", 素.枠, "50", "50", "200", "100", "", "90", ".jpg", "False", "White", "300", "200", "False", "False", ""}))
+    Sub 設定file作成(ByVal p As String, ByVal 素 As 素材, Optional ByVal サブフォルダも As Boolean = False)
+        File.WriteAllText(p, String.Join(vbCrLf, {素.写真, サブフォルダも.ToString, 素.枠, "50", "50", "200", "100", "", "90", ".jpg", "False", "White", "300", "200", "False", "False", ""}))
     End Sub
 
     Private 番人 As Timer
