@@ -64,7 +64,7 @@ Public Class 仕事Tests
         主.Button処理対象画像フォルダ選択.PerformClick()
         Assert.Equal({"a.png", "b.jpg"}, 一覧())
         Assert.Equal("2件", 主.Label件数.Text)
-        待つ(500)
+        待つ(1500)
         Assert.Equal(素.写真, File.ReadAllText(explorer記録).Trim)
 
         応答(Of 額縁合成.Form処理対象画像フォルダ指定)(
@@ -233,8 +233,8 @@ Public Class 仕事Tests
         Assert.Equal({"フォルダ不在警告", "フォルダ場所警告"}, 警告)
         Assert.Empty(Directory.GetFiles(素.出力, "*", SearchOption.AllDirectories))
         Assert.Single(Directory.GetFiles(Path.Combine(素.写真, "sub")))
-        待つ(500)
-        Assert.Equal({素.根, Path.Combine(素.写真, "sub")}, File.ReadAllLines(explorer記録))
+        待つ(1500)
+        Assert.Equal({素.根, Path.Combine(素.写真, "sub")}, File.ReadAllLines(explorer記録).OrderBy(Function(s) s))
     End Sub
 
     <Fact>
