@@ -91,7 +91,9 @@ Public Class Form1
     Private Sub 背景画像read()
         If is画像拡張子(Path.GetExtension(背景画像path)) AndAlso File.Exists(背景画像path) Then
             Try
+                Dim 旧image As Image = 背景image
                 背景image = Image.FromFile(背景画像path)
+                If Not IsNothing(旧image) Then 旧image.Dispose()
                 ' These values drive the preview size and the display ratio.
                 My.Settings.背景幅 = 背景image.Width
                 My.Settings.背景高 = 背景image.Height
@@ -122,6 +124,8 @@ Public Class Form1
 
         処理対象sps.Clear()
         If Not Directory.Exists(処理対象フォルダ) Then
+            ListBox対象ファイル.Items.Clear()
+            Label件数.Text = "0件"
             Exit Sub
         End If
 
@@ -137,7 +141,7 @@ Public Class Form1
         With ListBox対象ファイル
             .Items.Clear()
             .BeginUpdate()
-            フォルダCh数 = Len(処理対象フォルダ) + 2
+            フォルダCh数 = Len(処理対象フォルダ.TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar)) + 2
             For Each ファイルpath In sa
                 If is画像拡張子(Path.GetExtension(ファイルpath)) Then
                     .Items.Add(Mid(ファイルpath, フォルダCh数))
@@ -211,7 +215,9 @@ Public Class Form1
             g.DrawImage(背景image, 0, 0, 背景幅, 背景高)
         End If
         g.Dispose()
+        Dim 旧b As Image = PictureBox1.Image
         PictureBox1.Image = b
+        If Not IsNothing(旧b) Then 旧b.Dispose()
     End Sub
     Private Sub 画像保存()
 
@@ -288,7 +294,14 @@ Public Class Form1
             処理対象省略Path = 処理対象sps(i)
             処理対象path = 処理対象フォルダ & Path.DirectorySeparatorChar & 処理対象省略Path
             If File.Exists(処理対象path) Then
-                処理対象Image = Image.FromFile(処理対象path)
+                Dim 旧Image As Image = 処理対象Image
+                Try
+                    処理対象Image = Image.FromFile(処理対象path)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "画像読込エラー:" & 処理対象path, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End Try
+                If Not IsNothing(旧Image) Then 旧Image.Dispose()
                 画像表示()
                 ' The batch run saves from here, so the save always uses the preview that was just
                 ' drawn.

@@ -54,6 +54,7 @@ Public Class Form窓枠設定
                 変更時()
             End If
         End With
+        色設定.Dispose()
     End Sub
 
     Private Sub CheckBox窓塗り_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox窓塗り.CheckedChanged

@@ -45,9 +45,10 @@ Public Class Form画像ファイル作成
         End If
         Dim c As String = My.Settings.処理対象フォルダ
         Dim f As String = TextBox生成フォルダ.Text
-        ' Prefix test on the first Len(c) characters: with 処理対象フォルダ "D:\photos", "D:\photos\out"
-        ' is rejected.
-        If (Mid(f, 1, Len(c)) = c) Then
+        ' Prefix test on whole folder names: with 処理対象フォルダ "D:\photos", "D:\photos\out" is
+        ' rejected and "D:\photos2" is not.
+        Dim c区切 As String = c.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
+        If (Mid(f & IO.Path.DirectorySeparatorChar, 1, Len(c区切)) = c区切) Then
             MessageBox.Show("生成フォルダは処理対象フォルダの外に指定して下さい" & vbCrLf & "処理対象フォルダ=" & c, "フォルダ場所警告", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TextBox生成フォルダ.Select()
             Return

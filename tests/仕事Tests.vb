@@ -74,6 +74,23 @@ Public Class 仕事Tests
             End Sub)
         主.Button処理対象画像フォルダ選択.PerformClick()
         Assert.Equal({"a.png", "b.jpg"}, 一覧())
+
+        応答(Of 額縁合成.Form処理対象画像フォルダ指定)(
+            Sub(d)
+                d.TextBox対象フォルダ.Text = 素.写真 & Path.DirectorySeparatorChar
+                d.ButtonOK.PerformClick()
+            End Sub)
+        主.Button処理対象画像フォルダ選択.PerformClick()
+        Assert.Equal({"a.png", "b.jpg"}, 一覧())
+
+        応答(Of 額縁合成.Form処理対象画像フォルダ指定)(
+            Sub(d)
+                d.TextBox対象フォルダ.Text = Path.Combine(素.根, "無い")
+                d.ButtonOK.PerformClick()
+            End Sub)
+        主.Button処理対象画像フォルダ選択.PerformClick()
+        Assert.Empty(一覧())
+        Assert.Equal("0件", 主.Label件数.Text)
     End Sub
 
     <Fact>
@@ -113,6 +130,13 @@ Public Class 仕事Tests
         画素(Color.Blue, 150, 100)
         画素(Color.White, 100, 100)
         画素(Color.Black, 20, 100)
+
+        ' The photo and the preview that the next one replaces are released.
+        Dim 前の写真 As Image = CType(内部(主, "処理対象Image"), Image)
+        Dim 前の絵 As Image = 主.PictureBox1.Image
+        表示("a.png")
+        Assert.Throws(Of ArgumentException)(Function() 前の写真.Width)
+        Assert.Throws(Of ArgumentException)(Function() 前の絵.Width)
     End Sub
 
     <Fact>
@@ -189,18 +213,30 @@ Public Class 仕事Tests
     End Sub
 
     <Fact>
-    Sub 一括作成は一覧の全部をサブフォルダごと保存する()
+    Sub 一括作成は一覧の全部をサブフォルダごと保存し壊れた画像は知らせて飛ばす()
+        Dim 壊れた As String = Path.Combine(素.写真, "壊.jpg")
+        File.WriteAllText(壊れた, "x")
+        Dim 警告 As New List(Of String)
         背景選択()
         ドロップ(主.ListBox対象ファイル, 素.写真)
         主.CheckBoxサブフォルダも.Focus()
         主.CheckBoxサブフォルダも.Checked = True
+        メッセージ応答(警告)
         作成(Sub(d)
                d.TextBox生成フォルダ.Text = 素.出力
                d.ComboBox出力画像種別.Text = ".jpg"
                d.Button一括作成.PerformClick()
            End Sub)
+        Assert.Equal({"画像読込エラー:" & 壊れた}, 警告)
         Assert.Equal({"a.jpg", "b.jpg", Path.Combine("sub", "c.jpg")},
                      Directory.GetFiles(素.出力, "*", SearchOption.AllDirectories).Select(Function(f) f.Substring(素.出力.Length + 1)).OrderBy(Function(f) f))
+
+        ' After the batch, choosing an item only shows it.
+        Directory.Delete(素.出力, True)
+        Directory.CreateDirectory(素.出力)
+        主.ListBox対象ファイル.SelectedIndex = -1
+        表示("a.png")
+        Assert.Empty(Directory.GetFiles(素.出力, "*", SearchOption.AllDirectories))
     End Sub
 
     <Fact>
@@ -235,6 +271,18 @@ Public Class 仕事Tests
         Assert.Single(Directory.GetFiles(Path.Combine(素.写真, "sub")))
         待つ(1500)
         Assert.Equal({素.根, Path.Combine(素.写真, "sub")}, File.ReadAllLines(explorer記録).OrderBy(Function(s) s))
+
+        ' A photo folder that ends with a separator is the same folder.
+        警告.Clear()
+        ドロップ(主.ListBox対象ファイル, 素.写真 & Path.DirectorySeparatorChar)
+        作成(Sub(d)
+               d.TextBox生成フォルダ.Text = 素.写真
+               メッセージ応答(警告)
+               d.Button生成.PerformClick()
+               d.Button_Cancel.PerformClick()
+           End Sub)
+        Assert.Equal({"フォルダ場所警告"}, 警告)
+        Assert.Equal(3, Directory.GetFiles(素.写真).Length)
     End Sub
 
     <Fact>

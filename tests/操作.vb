@@ -108,7 +108,7 @@ Module 操作
         応答(Function() Application.OpenForms.OfType(Of T).FirstOrDefault, Sub(f) 動作(CType(f, T)))
     End Sub
 
-    Private Function 内部(ByVal o As Object, ByVal 名前 As String) As Object
+    Function 内部(ByVal o As Object, ByVal 名前 As String) As Object
         Dim t As Type = o.GetType
         Do Until t.GetField(名前, BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing
             t = t.BaseType
