@@ -11,11 +11,11 @@ Public Class Form処理対象画像フォルダ指定
 
     '■フォルダ 手入力・ドラッグドロップ対応
 
-    Private Sub TextBox生成フォルダ_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles TextBox対象フォルダ.DragEnter
+    Private Sub TextBox対象フォルダ_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles TextBox対象フォルダ.DragEnter
         DragEnterSub(sender, e)
     End Sub
 
-    Private Sub TextBox生成フォルダ_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles TextBox対象フォルダ.DragDrop
+    Private Sub TextBox対象フォルダ_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles TextBox対象フォルダ.DragDrop
         TextBox対象フォルダ.Text = DragDropSub(sender, e)
     End Sub
 

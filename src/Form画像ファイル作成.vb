@@ -33,7 +33,7 @@ Public Class Form画像ファイル作成
         検査終了("1")
     End Sub
 
-    Private Sub Button一括実行_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button一括作成.Click
+    Private Sub Button一括作成_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button一括作成.Click
         検査終了("A")
     End Sub
 
