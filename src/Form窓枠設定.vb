@@ -50,7 +50,7 @@ Public Class Form窓枠設定
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The text box value is what gets stored, not .色. Panel1 follows through its
                 ' binding.
-                My.Settings.窓色 = FromAGB(色設定.TextBox_RGB.Text)
+                My.Settings.窓色 = FromRGB(色設定.TextBox_RGB.Text)
                 変更時()
             End If
         End With

@@ -104,7 +104,7 @@ Module Module1
         End Try
     End Sub
 
-    Public Function FromAGB(ByVal s As String) As Color
+    Public Function FromRGB(ByVal s As String) As Color
         Dim v(2) As Integer
         Dim a() As String = Split(s, ",")
         For i As Integer = 0 To Math.Min(a.Length, 3) - 1

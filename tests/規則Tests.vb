@@ -34,10 +34,10 @@ Public Class 規則Tests
     End Sub
 
     <Fact>
-    Sub FromAGBはRGBの数を0から255に収め足りない数は0()
-        Assert.Equal(Color.FromArgb(1, 2, 3), 額縁合成.FromAGB("1, 2, 3"))
-        Assert.Equal(Color.FromArgb(255, 0, 0), 額縁合成.FromAGB("300,-5"))
-        Assert.Equal(Color.FromArgb(0, 0, 0), 額縁合成.FromAGB(""))
+    Sub FromRGBはRGBの数を0から255に収め足りない数は0()
+        Assert.Equal(Color.FromArgb(1, 2, 3), 額縁合成.FromRGB("1, 2, 3"))
+        Assert.Equal(Color.FromArgb(255, 0, 0), 額縁合成.FromRGB("300,-5"))
+        Assert.Equal(Color.FromArgb(0, 0, 0), 額縁合成.FromRGB(""))
     End Sub
 
     <Fact>
